@@ -41,6 +41,13 @@ Public Class frmMain
     End Sub
 
     ''' <summary>
+    ''' Brings the main window to the front with the focus, once the settings window has closed.
+    ''' </summary>
+    Public Sub FocusMe()
+        Me.Activate()
+    End Sub
+
+    ''' <summary>
     ''' End stops the whole process, so the settings form closes with this one.
     ''' </summary>
     Private Sub frmMain_FormClosing(sender As Object, e As FormClosingEventArgs) Handles MyBase.FormClosing
