@@ -44,7 +44,8 @@ Public Class frmMain
     ''' Brings the main window to the front with the focus, once the settings window has closed.
     ''' </summary>
     Public Sub FocusMe()
-        Me.Activate()
+        Me.BringToFront()
+        Me.Focus()
     End Sub
 
     ''' <summary>

@@ -45,6 +45,12 @@ Module Ui
         End Get
     End Property
 
+    Public ReadOnly Property SettingsWindow As frmSettings
+        Get
+            Return Easy_Weapon_Replacer.My.Forms.frmSettings
+        End Get
+    End Property
+
     ''' <summary>
     ''' Opens the main window afresh, as a new start of the program, with settings.ini holding the
     ''' given text (Nothing: no file).
@@ -73,6 +79,11 @@ Module Ui
             If form.GetType.Name = "MessageBoxForm" Then
                 Messages.Add(form.Text & ": " & form.GetType.GetField("msgbox_text", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).GetValue(form).ToString)
                 form.Close()
+            ElseIf form.Controls.OfType(Of TreeView).Any Then
+                ' A folder dialog: picks the user's own folder, as Environment's Personal folder.
+                Dim tree As TreeView = form.Controls.OfType(Of TreeView).First
+                tree.SelectedNode = tree.Nodes(0).Nodes.Cast(Of TreeNode).First(Function(node) node.Text = "Personal")
+                form.Controls.OfType(Of Button).First(Function(button) button.Text = "OK").PerformClick()
             End If
         Next
     End Sub
