@@ -29,6 +29,7 @@ Public Class frmMain
                 ' MainModel, PartModel.
                 DataGrid.Rows.Add(SplitLine)
             Loop
+            objReader.Close()
 
         Else
             MetroMessageBox.Show(Me, "Could not find WeaponIDTable.csv", "Weapon ID Table Missing", MessageBoxButtons.OK, MessageBoxIcon.Information)
@@ -67,6 +68,7 @@ Public Class frmMain
                 SplitLine = Split(TextLine, ",")
                 DataGrid.Rows.Add(SplitLine)
             Loop
+            objReader.Close()
 
         Else
             MetroMessageBox.Show(Me, "Could not find WeaponIDTable.csv", "Weapon ID Table Missing", MessageBoxButtons.OK, MessageBoxIcon.Information)
@@ -95,6 +97,7 @@ Public Class frmMain
                             DataGrid.Rows.Add(SplitLine)
                         End If
                     Loop
+                    objReader.Close()
 
                 Else
                     MetroMessageBox.Show(Me, "Could not find WeaponIDTable.csv", "Weapon ID Table Missing", MessageBoxButtons.OK, MessageBoxIcon.Information)
@@ -113,6 +116,7 @@ Public Class frmMain
                         SplitLine = Split(TextLine, ",")
                         DataGrid.Rows.Add(SplitLine)
                     Loop
+                    objReader.Close()
 
                 Else
                     MetroMessageBox.Show(Me, "Could not find WeaponIDTable.csv", "Weapon ID Table Missing", MessageBoxButtons.OK, MessageBoxIcon.Information)

@@ -2,6 +2,7 @@ Public Class StartTests
     <Fact>
     Sub MainWindowComesUpWithTheTableAndDefaultSettings()
         Run(Sub()
+                File.Copy(Path.Combine(Folder, "../../../../src/WeaponIDTable.csv"), "WeaponIDTable.csv", True)
                 Start()
                 Assert.Equal({"Settings Not Found: Settings file not found, a new one has been generated at " & Application.StartupPath & "\settings.ini"}, Messages)
                 Dim rows = File.ReadAllLines("WeaponIDTable.csv")

@@ -39,6 +39,12 @@ Module Ui
             End Sub))
     End Sub
 
+    ''' <summary>The weapon table the table and install tests start with.</summary>
+    Public ReadOnly Table As String() = {
+        "swd,swd012,Iron Sword,Single,swd012,",
+        "axe,axe020,Hunter Axe,Combined,axe020,axe520",
+        "swd,swd033,Bone Blade,Single,swd033,"}
+
     Public ReadOnly Property Main As frmMain
         Get
             Return Easy_Weapon_Replacer.My.Forms.frmMain
@@ -66,6 +72,11 @@ Module Ui
         Messages.Clear()
         Main.Show()
         Application.DoEvents()
+    End Sub
+
+    ''' <summary>Clicks a row of the main window's grid.</summary>
+    Public Sub ClickRow(row As Integer)
+        Raise(Main.DataGrid, "OnCellMouseClick", New DataGridViewCellMouseEventArgs(0, row, 0, 0, New MouseEventArgs(MouseButtons.Left, 1, 0, 0, 0)))
     End Sub
 
     ''' <summary>Raises one of a control's own events, as the user's click or key does.</summary>
