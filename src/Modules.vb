@@ -9,7 +9,7 @@ Module Modules
     Public targetWeaponIDFieldEnabled As Boolean
     Public Sub ReadSettings()
         If My.Computer.FileSystem.FileExists(Application.StartupPath & "\settings.ini") Then
-            Dim reader As IO.StreamReader = My.Computer.FileSystem.OpenTextFileReader(Application.StartupPath & "\settings.ini", System.Text.Encoding.Unicode)
+            Dim reader As IO.StreamReader = My.Computer.FileSystem.OpenTextFileReader(Application.StartupPath & "\settings.ini", System.Text.Encoding.UTF8)
             ' This first read discards line one, which ResetSettings and SaveSettings always write
             ' blank, so a key placed on the first line is never seen.
             Dim line As String = reader.ReadLine
@@ -135,10 +135,11 @@ Module Modules
                 End Try
                 ' Only the first weapon type folder, in the order GetDirectories returned them, is
                 ' processed; any other type folder in the mod is ignored. The list is then reused
-                ' for that type's ID folders.
-                frmMain.directoryList.SelectedIndex() = 0
+                ' for that type's ID folders. With no type folder listed, weaponType stays Nothing
+                ' and the type folder is reported missing.
+                If frmMain.directoryList.Items.Count > 0 Then frmMain.directoryList.SelectedIndex() = 0
                 Dim weaponType As String = frmMain.directoryList.SelectedItem
-                If IO.Directory.Exists(modDir & "\wp\" & weaponType) Then
+                If weaponType <> "" AndAlso IO.Directory.Exists(modDir & "\wp\" & weaponType) Then
                     frmMain.directoryList.Items.Clear()
                     For Each subMod3FolderName As String In IO.Directory.GetDirectories(modDir & "\wp\" & weaponType, "*")
                         frmMain.directoryList.Items.Add(IO.Path.GetFileName(subMod3FolderName))
@@ -197,9 +198,8 @@ Module Modules
             If IO.Directory.Exists(My.Application.Info.DirectoryPath & "\TEMP") Then
                 IO.Directory.Delete(My.Application.Info.DirectoryPath & "\TEMP", True)
             End If
-            ' MkDir("TEMP") resolves against the current directory, not the application folder;
-            ' CopyDirectory below creates its destination itself.
-            MkDir("TEMP")
+            ' TEMP is made in the application folder, where the copy and the renames use it.
+            MkDir(My.Application.Info.DirectoryPath & "\TEMP")
             ' Copies the mod's whole tree into TEMP, so the renames never touch the mod's own
             ' files.
             My.Computer.FileSystem.CopyDirectory(frmMain.txtModNativePCPath.Text, My.Application.Info.DirectoryPath & "\TEMP", True)

@@ -142,10 +142,11 @@ Public Class frmMain
     Private Sub txtModNativePCPath_TextChanged(sender As Object, e As EventArgs) Handles txtModNativePCPath.TextChanged
         Dim inputText As String = txtModNativePCPath.Text
 
-        ' Strips quotes from pasted paths: "C:\mod\nativePC" becomes C:\mod\nativePC. Setting Text
-        ' raises this event again, but the second pass changes nothing, so it stops.
-        inputText = inputText.Replace("'", "").Trim
-        inputText = inputText.Replace("""", "").Trim
+        ' Strips quotes around pasted paths: "C:\mod\nativePC" becomes C:\mod\nativePC, while typed
+        ' spaces and apostrophes stay. Setting Text raises this event again, but the second pass
+        ' changes nothing, so it stops.
+        If inputText.StartsWith("'") Or inputText.StartsWith("""") Then inputText = inputText.Trim("'"c, """"c).Trim
+        inputText = inputText.Replace("""", "")
 
         txtModNativePCPath.Text = inputText
     End Sub
@@ -173,8 +174,8 @@ Public Class frmMain
     Private Sub DataGrid_CellMouseClick(sender As Object, e As DataGridViewCellMouseEventArgs) Handles DataGrid.CellMouseClick
         Dim row As DataGridViewRow
 
-        ' A row with fewer fields leaves cells without a value, and ToString then throws. The
-        ' empty Catch ignores that click.
+        ' A row with fewer fields leaves cells without a value: a missing name or model type shows
+        ' blank, while a missing ID makes ToString throw, and the empty Catch ignores that click.
         Try
             If e.RowIndex >= 0 Then
 
@@ -183,10 +184,10 @@ Public Class frmMain
                 ' Indexes follow the designer column order: 0 Type, 1 ID, 2 ModelName, 3
                 ' ModelType.
                 txtTargetWeaponID.Text = row.Cells(1).Value.ToString
-                txtTargetWeaponName.Text = row.Cells(2).Value.ToString
+                txtTargetWeaponName.Text = CStr(row.Cells(2).Value)
                 txtTargetWeaponType.Text = row.Cells(0).Value.ToString
 
-                If row.Cells(3).Value.ToString = "Combined" Then
+                If CStr(row.Cells(3).Value) = "Combined" Then
                     lblCombinedWarning1.Visible = True
                     lblCombinedWarning2.Visible = True
 

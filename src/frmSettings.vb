@@ -93,14 +93,14 @@ Public Class frmSettings
     End Sub
 
     ''' <summary>
-    ''' Quotes are stripped from pasted paths, so "C:\Games\MHW" becomes C:\Games\MHW and can pass
-    ''' DirectoryExists.
+    ''' Quotes around a pasted path are stripped, so "C:\Games\MHW" becomes C:\Games\MHW and can pass
+    ''' DirectoryExists; spaces and apostrophes typed inside a path stay.
     ''' </summary>
     Private Sub txtRootFolder_TextChanged(sender As Object, e As EventArgs) Handles txtRootFolder.TextChanged
         Dim tmp As String
             tmp = txtRootFolder.Text
-            tmp = tmp.Replace("'", "").Trim()
-            tmp = tmp.Replace("""", "").Trim()
+            If tmp.StartsWith("'") Or tmp.StartsWith("""") Then tmp = tmp.Trim("'"c, """"c).Trim()
+            tmp = tmp.Replace("""", "")
             txtRootFolder.Text = tmp
     End Sub
 

@@ -47,6 +47,14 @@ Public Class InstallTests
                 Assert.Equal("wp/swd/swd045/mod/swd045.mod3", File.ReadAllText(Path.Combine(Installed, "mod/swd012.mod3")))
                 Assert.True(File.Exists(Path.Combine(modPath, "wp/swd/swd045/mod/swd045.mod3")))
                 Assert.False(Directory.Exists(Path.Combine(Folder, "TEMP")))
+                Messages.Clear()
+                Directory.SetCurrentDirectory(Directory.CreateDirectory(Path.Combine(Root, "TEMP")).Parent.FullName)
+                Try
+                    Replace(modPath)
+                Finally
+                    Directory.SetCurrentDirectory(Folder)
+                End Try
+                Assert.Equal({Success}, Messages)
             End Sub)
     End Sub
 
@@ -96,10 +104,13 @@ Public Class InstallTests
                 rootPath = Game
                 Replace(Path.Combine(Root, "no such mod"))
                 Replace(Game)
+                Directory.CreateDirectory(Path.Combine(Game, "wp"))
+                Replace(Game)
                 Assert.Equal({"Select a Weapon to Replace: You must select a weapon to replace.",
                               "MHW Root Folder Missing: The Monster Hunter World root directory could not be found. Open settings and verify the path.",
                               "Error: Mod nativePC directory not found. Verify the path is correct.",
-                              "Error: The wp folder was not found, is this not a weapon mod?"}, Messages)
+                              "Error: The wp folder was not found, is this not a weapon mod?",
+                              "Error: The weapon type folder was not found, are all of the files there?"}, Messages)
             End Sub)
     End Sub
 End Class

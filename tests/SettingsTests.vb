@@ -19,6 +19,9 @@ Public Class SettingsTests
                 Assert.True(SettingsWindow.chkDarkMode.Checked)
                 Assert.True(Main.txtTargetWeaponID.Enabled)
                 Assert.Empty(Messages)
+                Start(SettingsText(Folder, "FALSE", "FALSE"), New Text.UTF8Encoding(False))
+                Assert.Equal(Folder, rootPath)
+                Assert.Empty(Messages)
             End Sub)
     End Sub
 
@@ -54,7 +57,7 @@ Public Class SettingsTests
 
     <Fact>
     Sub SettingsWindowShowsAndSavesTheSettings()
-        Dim chosen As String = Directory.CreateDirectory(Path.Combine(Folder, "chosen root")).FullName
+        Dim chosen As String = Directory.CreateDirectory(Path.Combine(Folder, "Bob's root")).FullName
         Run(Sub()
                 Start(SettingsText(Folder, "FALSE", "TRUE"))
                 Main.cmdOpenSettings.PerformClick()
@@ -64,6 +67,11 @@ Public Class SettingsTests
                 Assert.True(SettingsWindow.chkTargetWeaponIDField.Checked)
                 Assert.False(SettingsWindow.chkDarkMode.Checked)
                 Assert.False(Main.Enabled)
+                SettingsWindow.txtRootFolder.Text = ""
+                For Each key As Char In chosen
+                    SettingsWindow.txtRootFolder.SelectedText = key
+                Next
+                Assert.Equal(chosen, SettingsWindow.txtRootFolder.Text)
                 SettingsWindow.txtRootFolder.Text = """" & chosen & "'"
                 Assert.Equal(chosen, SettingsWindow.txtRootFolder.Text)
                 SettingsWindow.MetroButton2.PerformClick()

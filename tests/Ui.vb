@@ -59,16 +59,16 @@ Module Ui
 
     ''' <summary>
     ''' Opens the main window afresh, as a new start of the program, with settings.ini holding the
-    ''' given text (Nothing: no file).
+    ''' given text (Nothing: no file), in UTF-8 with a byte order mark unless another encoding is given.
     ''' </summary>
-    Public Sub Start(Optional settings As String = Nothing)
+    Public Sub Start(Optional settings As String = Nothing, Optional encoding As Text.Encoding = Nothing)
         Easy_Weapon_Replacer.My.Forms.frmSettings = Nothing
         Easy_Weapon_Replacer.My.Forms.frmMain = Nothing
         rootPath = Nothing
         DarkModeEnabled = False
         targetWeaponIDFieldEnabled = False
         File.Delete(SettingsFile)
-        If settings IsNot Nothing Then File.WriteAllText(SettingsFile, settings, Text.Encoding.UTF8)
+        If settings IsNot Nothing Then File.WriteAllText(SettingsFile, settings, If(encoding, Text.Encoding.UTF8))
         Messages.Clear()
         Main.Show()
         Application.DoEvents()
