@@ -145,7 +145,7 @@ Public Class frmMain
         ' Strips quotes around pasted paths: "C:\mod\nativePC" becomes C:\mod\nativePC, while typed
         ' spaces and apostrophes stay. Setting Text raises this event again, but the second pass
         ' changes nothing, so it stops.
-        If inputText.StartsWith("'") Or inputText.StartsWith("""") Then inputText = inputText.Trim("'"c, """"c).Trim
+        If inputText.StartsWith("'") OrElse inputText.StartsWith("""") Then inputText = inputText.Trim("'"c, """"c).Trim
         inputText = inputText.Replace("""", "")
 
         txtModNativePCPath.Text = inputText

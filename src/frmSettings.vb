@@ -99,7 +99,7 @@ Public Class frmSettings
     Private Sub txtRootFolder_TextChanged(sender As Object, e As EventArgs) Handles txtRootFolder.TextChanged
         Dim tmp As String
             tmp = txtRootFolder.Text
-            If tmp.StartsWith("'") Or tmp.StartsWith("""") Then tmp = tmp.Trim("'"c, """"c).Trim()
+            If tmp.StartsWith("'") OrElse tmp.StartsWith("""") Then tmp = tmp.Trim("'"c, """"c).Trim()
             tmp = tmp.Replace("""", "")
             txtRootFolder.Text = tmp
     End Sub

@@ -48,7 +48,8 @@ Public Class InstallTests
                 Assert.True(File.Exists(Path.Combine(modPath, "wp/swd/swd045/mod/swd045.mod3")))
                 Assert.False(Directory.Exists(Path.Combine(Folder, "TEMP")))
                 Messages.Clear()
-                Directory.SetCurrentDirectory(Directory.CreateDirectory(Path.Combine(Root, "TEMP")).Parent.FullName)
+                Directory.CreateDirectory(Path.Combine(Root, "TEMP"))
+                Directory.SetCurrentDirectory(Root)
                 Try
                     Replace(modPath)
                 Finally
