@@ -29,7 +29,7 @@ Partial Class frmSettings
         Me.MetroLabel1 = New MetroFramework.Controls.MetroLabel()
         Me.txtRootFolder = New MetroFramework.Controls.MetroTextBox()
         Me.cmdBrowseFolders = New MetroFramework.Controls.MetroButton()
-        Me.MetroButton2 = New MetroFramework.Controls.MetroButton()
+        Me.cmdSaveAndClose = New MetroFramework.Controls.MetroButton()
         Me.cmdResetSettings = New MetroFramework.Controls.MetroButton()
         Me.chkDarkMode = New MetroFramework.Controls.MetroCheckBox()
         Me.FolderBrowserDialog1 = New System.Windows.Forms.FolderBrowserDialog()
@@ -101,14 +101,14 @@ Partial Class frmSettings
         Me.cmdBrowseFolders.Text = "Browse"
         Me.cmdBrowseFolders.UseSelectable = True
         '
-        'MetroButton2
+        'cmdSaveAndClose
         '
-        Me.MetroButton2.Location = New System.Drawing.Point(305, 191)
-        Me.MetroButton2.Name = "MetroButton2"
-        Me.MetroButton2.Size = New System.Drawing.Size(122, 23)
-        Me.MetroButton2.TabIndex = 40
-        Me.MetroButton2.Text = "Save and Close"
-        Me.MetroButton2.UseSelectable = True
+        Me.cmdSaveAndClose.Location = New System.Drawing.Point(305, 191)
+        Me.cmdSaveAndClose.Name = "cmdSaveAndClose"
+        Me.cmdSaveAndClose.Size = New System.Drawing.Size(122, 23)
+        Me.cmdSaveAndClose.TabIndex = 40
+        Me.cmdSaveAndClose.Text = "Save and Close"
+        Me.cmdSaveAndClose.UseSelectable = True
         '
         'cmdResetSettings
         '
@@ -147,7 +147,7 @@ Partial Class frmSettings
         Me.Controls.Add(Me.chkTargetWeaponIDField)
         Me.Controls.Add(Me.chkDarkMode)
         Me.Controls.Add(Me.cmdResetSettings)
-        Me.Controls.Add(Me.MetroButton2)
+        Me.Controls.Add(Me.cmdSaveAndClose)
         Me.Controls.Add(Me.cmdBrowseFolders)
         Me.Controls.Add(Me.MetroLabel2)
         Me.Controls.Add(Me.MetroLabel1)
@@ -168,7 +168,7 @@ Partial Class frmSettings
     Friend WithEvents MetroLabel2 As MetroFramework.Controls.MetroLabel
     Friend WithEvents MetroLabel1 As MetroFramework.Controls.MetroLabel
     Friend WithEvents txtRootFolder As MetroFramework.Controls.MetroTextBox
-    Friend WithEvents MetroButton2 As MetroFramework.Controls.MetroButton
+    Friend WithEvents cmdSaveAndClose As MetroFramework.Controls.MetroButton
     Friend WithEvents cmdBrowseFolders As MetroFramework.Controls.MetroButton
     Friend WithEvents cmdResetSettings As MetroFramework.Controls.MetroButton
     Friend WithEvents chkDarkMode As MetroFramework.Controls.MetroCheckBox

@@ -52,7 +52,7 @@ Public Class frmSettings
         chkTargetWeaponIDField.Checked = False
     End Sub
 
-    Private Sub MetroButton2_Click(sender As Object, e As EventArgs) Handles MetroButton2.Click
+    Private Sub cmdSaveAndClose_Click(sender As Object, e As EventArgs) Handles cmdSaveAndClose.Click
         Me.Close()
     End Sub
 

@@ -74,7 +74,7 @@ Public Class SettingsTests
                 Assert.Equal(chosen, SettingsWindow.txtRootFolder.Text)
                 SettingsWindow.txtRootFolder.Text = """" & chosen & "'"
                 Assert.Equal(chosen, SettingsWindow.txtRootFolder.Text)
-                SettingsWindow.MetroButton2.PerformClick()
+                SettingsWindow.cmdSaveAndClose.PerformClick()
             End Sub)
         Run(Sub()
                 Assert.Empty(Messages)
@@ -101,7 +101,7 @@ Public Class SettingsTests
                 Start(SettingsText(Folder, "FALSE", "FALSE"))
                 Main.cmdOpenSettings.PerformClick()
                 SettingsWindow.txtRootFolder.Text = Path.Combine(Folder, "no such folder")
-                SettingsWindow.MetroButton2.PerformClick()
+                SettingsWindow.cmdSaveAndClose.PerformClick()
                 Assert.Equal({"Invalid Directory: The directory specified does not exist, resetting to default."}, Messages)
                 Assert.Equal("ROOTPATH=" & DefaultRoot, File.ReadAllLines(SettingsFile)(1))
             End Sub)
@@ -120,7 +120,7 @@ Public Class SettingsTests
                 Assert.Equal(MetroFramework.MetroThemeStyle.Light, SettingsWindow.Theme)
                 Click(SettingsWindow.chkDarkMode)
                 Assert.True(SettingsWindow.chkDarkMode.Checked)
-                SettingsWindow.MetroButton2.PerformClick()
+                SettingsWindow.cmdSaveAndClose.PerformClick()
                 Start(File.ReadAllText(SettingsFile))
                 Assert.Equal(MetroFramework.MetroThemeStyle.Dark, Main.Theme)
             End Sub)
@@ -133,7 +133,7 @@ Public Class SettingsTests
                 For Each unlocked In {True, False}
                     Main.cmdOpenSettings.PerformClick()
                     Click(SettingsWindow.chkTargetWeaponIDField)
-                    SettingsWindow.MetroButton2.PerformClick()
+                    SettingsWindow.cmdSaveAndClose.PerformClick()
                     Assert.Equal(unlocked, Main.txtTargetWeaponID.Enabled)
                     Assert.Equal("TARGETWEAPONID=" & unlocked.ToString.ToUpper, File.ReadAllLines(SettingsFile)(3))
                 Next
