@@ -137,7 +137,7 @@ Module Modules
                 ' processed; any other type folder in the mod is ignored. The list is then reused
                 ' for that type's ID folders. With no type folder listed, weaponType stays Nothing
                 ' and the type folder is reported missing.
-                If frmMain.directoryList.Items.Count > 0 Then frmMain.directoryList.SelectedIndex() = 0
+                If frmMain.directoryList.Items.Count > 0 Then frmMain.directoryList.SelectedIndex = 0
                 Dim weaponType As String = frmMain.directoryList.SelectedItem
                 If weaponType <> "" AndAlso IO.Directory.Exists(modDir & "\wp\" & weaponType) Then
                     frmMain.directoryList.Items.Clear()

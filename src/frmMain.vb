@@ -157,9 +157,7 @@ Public Class frmMain
 
             If My.Computer.FileSystem.FileExists(rootPath + "\MonsterHunterWorld.exe") = True Then
 
-                Dim Type As String = txtTargetWeaponType.Text
-
-                Call AnalyzeMod(txtTargetWeaponID.Text, Type)
+                Call AnalyzeMod(txtTargetWeaponID.Text, txtTargetWeaponType.Text)
 
             Else
                 MetroMessageBox.Show(Me, "The Monster Hunter World root directory could not be found. Open settings and verify the path.", "MHW Root Folder Missing", MessageBoxButtons.OK, MessageBoxIcon.Information)

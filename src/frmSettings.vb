@@ -98,10 +98,10 @@ Public Class frmSettings
     ''' </summary>
     Private Sub txtRootFolder_TextChanged(sender As Object, e As EventArgs) Handles txtRootFolder.TextChanged
         Dim tmp As String
-            tmp = txtRootFolder.Text
-            If tmp.StartsWith("'") OrElse tmp.StartsWith("""") Then tmp = tmp.Trim("'"c, """"c).Trim()
-            tmp = tmp.Replace("""", "")
-            txtRootFolder.Text = tmp
+        tmp = txtRootFolder.Text
+        If tmp.StartsWith("'") OrElse tmp.StartsWith("""") Then tmp = tmp.Trim("'"c, """"c).Trim()
+        tmp = tmp.Replace("""", "")
+        txtRootFolder.Text = tmp
     End Sub
 
     Private Sub chkTargetWeaponIDField_Click(sender As Object, e As EventArgs) Handles chkTargetWeaponIDField.Click
